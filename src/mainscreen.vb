@@ -83,7 +83,7 @@ Public Class mainscreen
 
         ' Seeding clipBoardPrev with the text already on the clipboard keeps it from being
         ' captured on the first tick.
-        clipBoardPrev = Clipboard.GetDataObject.GetData(DataFormats.StringFormat, True)
+        If Clipboard.GetDataObject IsNot Nothing Then clipBoardPrev = Clipboard.GetDataObject.GetData(DataFormats.StringFormat, True)
         trayIcon()
         timerClip.Enabled = True
         ' The limit allows twelve captures per run. It is not stored, so it starts again at 12 on
@@ -212,6 +212,8 @@ Public Class mainscreen
         Dim clip As String
         Dim setClip As Object
         Dim count As Integer
+        ' Mono gives no data object while the X clipboard is empty: no new text.
+        If Clipboard.GetDataObject Is Nothing Then Exit Sub
         ' File drops take priority over text. Their names are joined into one string only for
         ' change detection; for example, two files "a" and "b" give "ab".
         If Clipboard.GetDataObject.GetData(DataFormats.FileDrop, True) IsNot Nothing Then
