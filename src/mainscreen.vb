@@ -83,7 +83,8 @@ Public Class mainscreen
 
         ' Seeding clipBoardPrev with the text already on the clipboard keeps it from being
         ' captured on the first tick.
-        If Clipboard.GetDataObject IsNot Nothing Then clipBoardPrev = Clipboard.GetDataObject.GetData(DataFormats.StringFormat, True)
+        Dim clipData As IDataObject = Clipboard.GetDataObject
+        If clipData IsNot Nothing Then clipBoardPrev = clipData.GetData(DataFormats.StringFormat, True)
         trayIcon()
         timerClip.Enabled = True
         ' The limit allows twelve captures per run. It is not stored, so it starts again at 12 on
@@ -212,17 +213,19 @@ Public Class mainscreen
         Dim clip As String
         Dim setClip As Object
         Dim count As Integer
-        ' Mono gives no data object while the X clipboard is empty: no new text.
-        If Clipboard.GetDataObject Is Nothing Then Exit Sub
+        ' Mono gives no data object while the X clipboard is empty: no new text. It is read once a
+        ' tick, as it empties between two reads when the program that owned it exits.
+        Dim clipData As IDataObject = Clipboard.GetDataObject
+        If clipData Is Nothing Then Exit Sub
         ' File drops take priority over text. Their names are joined into one string only for
         ' change detection; for example, two files "a" and "b" give "ab".
-        If Clipboard.GetDataObject.GetData(DataFormats.FileDrop, True) IsNot Nothing Then
-            setClip = Clipboard.GetDataObject.GetData(DataFormats.FileDrop, True)
+        If clipData.GetData(DataFormats.FileDrop, True) IsNot Nothing Then
+            setClip = clipData.GetData(DataFormats.FileDrop, True)
             For count = 0 To setClip.length - 1
                 clip &= setClip(count)
             Next
         Else
-            clip = Clipboard.GetDataObject.GetData(DataFormats.StringFormat, True)
+            clip = clipData.GetData(DataFormats.StringFormat, True)
         End If
 
 
@@ -231,7 +234,7 @@ Public Class mainscreen
             clipBoardPrev = clip
 
             'test for filenames
-            If Clipboard.GetDataObject.GetData(DataFormats.FileDrop, True) IsNot Nothing Then
+            If clipData.GetData(DataFormats.FileDrop, True) IsNot Nothing Then
                 ' setClip still holds the file list read at the top of this tick.
                 For count = 0 To setClip.length - 1
                     handleFilename(setClip(count))
