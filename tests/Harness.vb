@@ -44,7 +44,7 @@ Public MustInherit Class Harness
         Return False
     End Function
 
-    ''' <summary>Puts data on the clipboard and pumps until the program has seen it.</summary>
+    ''' <summary>Puts data on the clipboard and pumps a few ticks of the program's clipboard timer.</summary>
     Protected Sub Copy(ByVal data As Object)
         Clipboard.SetDataObject(data)
         Pump(400)

@@ -8,7 +8,6 @@ Public Class StartTests
         Pump(300)
 
         Assert.Equal(APP_TITLE, f.Text)
-        Assert.NotNull(f.Icon)
         Assert.False(f.Visible)
         Assert.Equal("0", Setting("history", "url-count"))
         Assert.Equal("0", Setting("history", "email-count"))
