@@ -34,10 +34,13 @@ Partial Public Class history
         For i = 1 To count
             item = GetSetting("ClipGuy", "history-" & prefix, i, "")
             ' Wildcard characters in the search text act as patterns. An empty search matches
-            ' every item.
-            If item Like "*" & textSearch.Text & "*" Then
-                listHistory.Items.Add(item)
-            End If
+            ' every item, and a pattern that is not valid (an unclosed "[") matches none.
+            Try
+                If item Like "*" & textSearch.Text & "*" Then
+                    listHistory.Items.Add(item)
+                End If
+            Catch ex As ArgumentException
+            End Try
         Next
     End Sub
 

@@ -22,6 +22,8 @@ Public Class HistoryTests
         Assert.Equal({"https://example.org/b"}, Items(window))
         window.textSearch.Text = "files*.zip"
         Assert.Equal({"ftp://files.example.net/c.zip"}, Items(window))
+        window.textSearch.Text = "example.org["
+        Assert.Empty(Items(window))
         window.textSearch.Text = ""
         Assert.Equal(3, Items(window).Length)
     End Sub
