@@ -131,10 +131,10 @@ Public Class mainscreen
         ' name, or the style is not applied.
         datagridURL.SetDataBinding(datasetURL, "datatableURL")
 
-        Dim myDataGridAboutTableStyle As New DataGridTableStyle
+        Dim myDataGridURLTableStyle As New DataGridTableStyle
         ' Set the MappingName to bind the TableStyle with the table.
-        myDataGridAboutTableStyle.MappingName = "datatableURL"
-        datagridURL.TableStyles.Add(myDataGridAboutTableStyle)
+        myDataGridURLTableStyle.MappingName = "datatableURL"
+        datagridURL.TableStyles.Add(myDataGridURLTableStyle)
 
         '
         ' Create the "E-Mails" table.
