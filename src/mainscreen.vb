@@ -326,14 +326,14 @@ Public Class mainscreen
 
     End Sub
 
-    Private Sub handleEMAIL(ByVal url As String)
+    Private Sub handleEMAIL(ByVal email As String)
         Dim i As Integer
         Dim row(1) As Object
 
         ' Only slots 0 to 3 take part, and slot 3 is the newest. A value is skipped only if it is
         ' among the last four stored, so older repeats are recorded again.
         For i = 0 To 3
-            If recentEMAIL(i) = url Then
+            If recentEMAIL(i) = email Then
                 Exit Sub
             End If
         Next
@@ -342,9 +342,9 @@ Public Class mainscreen
         ' numbered from 1. With a count of 5, the address is stored under "6".
         SaveSetting("ClipGuy", "history", "email-count", CInt(GetSetting("ClipGuy", "history", "email-count", "0")) + 1)
         ' Stored under "history-email" with the new count as the value name.
-        SaveSetting("ClipGuy", "history-email", CInt(GetSetting("ClipGuy", "history", "email-count", "")), url)
+        SaveSetting("ClipGuy", "history-email", CInt(GetSetting("ClipGuy", "history", "email-count", "")), email)
 
-        row(0) = url
+        row(0) = email
         ' Now goes into a String column, so the time is kept as text.
         row(1) = Now
         datasetEMAIL.Tables(0).Rows.Add(row)
@@ -355,7 +355,7 @@ Public Class mainscreen
         For i = 0 To 2
             recentEMAIL(i) = recentEMAIL(i + 1)
         Next
-        recentEMAIL(3) = url
+        recentEMAIL(3) = email
         updateMenu()
 
     End Sub
@@ -385,20 +385,20 @@ Public Class mainscreen
         updateMenu()
 
     End Sub
-    Private Sub handleFilename(ByVal url As String)
+    Private Sub handleFilename(ByVal filename As String)
         Dim i As Integer
         Dim row(1) As Object
 
         For i = 0 To 3
-            If recentFilename(i) = url Then
+            If recentFilename(i) = filename Then
                 Exit Sub
             End If
         Next
 
         SaveSetting("ClipGuy", "history", "filename-count", CInt(GetSetting("ClipGuy", "history", "filename-count", "0")) + 1)
-        SaveSetting("ClipGuy", "history-filename", CInt(GetSetting("ClipGuy", "history", "filename-count", "")), url)
+        SaveSetting("ClipGuy", "history-filename", CInt(GetSetting("ClipGuy", "history", "filename-count", "")), filename)
 
-        row(0) = url
+        row(0) = filename
         row(1) = Now
         datasetFilenames.Tables(0).Rows.Add(row)
         datasetFilenames.AcceptChanges()
@@ -406,7 +406,7 @@ Public Class mainscreen
         For i = 0 To 2
             recentFilename(i) = recentFilename(i + 1)
         Next
-        recentFilename(3) = url
+        recentFilename(3) = filename
         updateMenu()
 
     End Sub
