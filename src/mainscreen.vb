@@ -446,19 +446,19 @@ Public Class mainscreen
         i += 1
         ' Entries are listed newest first, from slot 3 down to 0, and empty slots add no item.
         If Not recentURL(3) = "" Then
-            menu_items(i) = New MenuItem(recentURL(3), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentURL(3), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentURL(2) = "" Then
-            menu_items(i) = New MenuItem(recentURL(2), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentURL(2), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentURL(1) = "" Then
-            menu_items(i) = New MenuItem(recentURL(1), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentURL(1), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentURL(0) = "" Then
-            menu_items(i) = New MenuItem(recentURL(0), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentURL(0), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
 
@@ -470,19 +470,19 @@ Public Class mainscreen
 
         i += 1
         If Not recentEMAIL(3) = "" Then
-            menu_items(i) = New MenuItem(recentEMAIL(3), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentEMAIL(3), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentEMAIL(2) = "" Then
-            menu_items(i) = New MenuItem(recentEMAIL(2), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentEMAIL(2), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentEMAIL(1) = "" Then
-            menu_items(i) = New MenuItem(recentEMAIL(1), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentEMAIL(1), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentEMAIL(0) = "" Then
-            menu_items(i) = New MenuItem(recentEMAIL(0), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentEMAIL(0), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
 
@@ -494,19 +494,19 @@ Public Class mainscreen
 
         i += 1
         If Not recentFilename(3) = "" Then
-            menu_items(i) = New MenuItem(recentFilename(3), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentFilename(3), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentFilename(2) = "" Then
-            menu_items(i) = New MenuItem(recentFilename(2), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentFilename(2), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentFilename(1) = "" Then
-            menu_items(i) = New MenuItem(recentFilename(1), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentFilename(1), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
         If Not recentFilename(0) = "" Then
-            menu_items(i) = New MenuItem(recentFilename(0), New EventHandler(AddressOf copy_keyboard_click))
+            menu_items(i) = New MenuItem(recentFilename(0), New EventHandler(AddressOf copy_recent_click))
             i += 1
         End If
 
@@ -521,7 +521,7 @@ Public Class mainscreen
 
     End Sub
 
-    Private Sub copy_keyboard_click(ByVal sender As Object, ByVal e As System.EventArgs)
+    Private Sub copy_recent_click(ByVal sender As Object, ByVal e As System.EventArgs)
         ' clipBoardPrev is set before the clipboard write so the next timer tick sees no change
         ' and does not capture the re-copied entry.
         clipBoardPrev = sender.text
