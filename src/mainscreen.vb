@@ -627,8 +627,8 @@ Public Class mainscreen
 
 
     Private Sub MenuItem3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MenuItem3.Click
-        Dim demotext As New about
-        demotext.Show()
+        Dim form_about As New about
+        form_about.Show()
         Exit Sub
     End Sub
 
