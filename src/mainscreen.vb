@@ -662,8 +662,7 @@ Public Class mainscreen
 
     Private Sub datagridURL_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles datagridURL.MouseUp
         Dim hti As DataGrid.HitTestInfo
-        Dim realP = New Point(e.X, e.Y)
-        hti = datagridURL.HitTest(realP)
+        hti = datagridURL.HitTest(e.X, e.Y)
 
         ' Verify that the column was hit... 
         If hti.Type = DataGrid.HitTestType.Cell Then
@@ -687,8 +686,7 @@ Public Class mainscreen
 
     Private Sub datagridEmail_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles datagridEmail.MouseUp
         Dim hti As DataGrid.HitTestInfo
-        Dim realP = New Point(e.X, e.Y)
-        hti = datagridEmail.HitTest(realP)
+        hti = datagridEmail.HitTest(e.X, e.Y)
 
         ' Verify that the column was hit... 
         If hti.Type = DataGrid.HitTestType.Cell Then
@@ -701,8 +699,7 @@ Public Class mainscreen
 
     Private Sub datagridFilename_MouseUp(ByVal sender As Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles datagridFilename.MouseUp
         Dim hti As DataGrid.HitTestInfo
-        Dim realP = New Point(e.X, e.Y)
-        hti = datagridFilename.HitTest(realP)
+        hti = datagridFilename.HitTest(e.X, e.Y)
 
         ' Verify that the column was hit... 
         If hti.Type = DataGrid.HitTestType.Cell Then
